@@ -280,6 +280,34 @@ Partial Public Class Main
         Next
     End Sub
 
+    Private Sub RenameItem(ByVal item As ListViewItem)
+        Dim oldPath As String = item.Tag.ToString
+        Dim newName As String = InputBox(Nosa("rename2"), , Path.GetFileName(oldPath)).Trim
+
+        ' An empty or unchanged name leaves everything as it is.
+        If newName.Length < 1 OrElse newName = Path.GetFileName(oldPath) Then Exit Sub
+
+        Try
+            If FileExists(oldPath) Then
+                RenameFile(oldPath, newName)
+            Else
+                RenameDirectory(oldPath, newName)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message, vbExclamation)
+            Exit Sub
+        End Try
+
+        ' The record follows the item, so its use count and hidden state stay with it.
+        Dim newPath As String = Path.Combine(Path.GetDirectoryName(oldPath), newName)
+        xe = QueryItem(item.Name)
+        xe.SetAttribute("path", newPath.ToLower)
+        xd.Save(dataFile)
+        item.Text = newName
+        item.Name = newPath.ToLower
+        item.Tag = newPath
+    End Sub
+
     Private Sub MoveItems()
         ' Executables may not be moved.
         If HasAppSelected() Then

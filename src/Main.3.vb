@@ -139,7 +139,7 @@ Partial Public Class Main
     ''' <summary>
     ''' This uses the same language mapping as the tsmiHelp item above; keep both in step.
     ''' </summary>
-    Private Sub Me_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs)
+    Private Sub Me_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
 
         If Not startPath Like "*Debug" Then On Error Resume Next
 
@@ -158,7 +158,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub Me_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Me_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
 
         If Not startPath Like "*Debug" Then On Error Resume Next
 

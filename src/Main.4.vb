@@ -195,7 +195,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub Me_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Me_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
         Select Case e.KeyCode
@@ -252,7 +252,7 @@ Partial Public Class Main
         End Select
     End Sub
 
-    Private Sub Me_Shown(sender As Object, e As EventArgs)
+    Private Sub Me_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
         LoadLangText()
@@ -279,6 +279,15 @@ Partial Public Class Main
         ' Run the first refresh now rather than waiting a full interval. uiShown is set just
         ' before it.
         t_Tick(t, New EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the list; the timer, Refresh, Options and the licence key all come through here.
+    ''' </summary>
+    Public Sub t_Tick(sender As Object, e As EventArgs) Handles t.Tick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+
+        SelfService.LoadToList()
     End Sub
 
     Private Sub tBg_Tick(sender As Object, e As EventArgs) Handles tBg.Tick
@@ -344,7 +353,7 @@ Partial Public Class Main
         tsmiEdit.ForeColor = Color.White
     End Sub
 
-    Private Sub Me_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Me_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
         If e.CloseReason = CloseReason.UserClosing Then
@@ -352,6 +361,7 @@ Partial Public Class Main
             ' form open.
             If MsgBox(SelfService.Nosa("ask_exit"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then e.Cancel = True
         End If
+        If Not e.Cancel Then SaveSettings()
     End Sub
 
     Private Sub HideShowButtons()

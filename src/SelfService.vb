@@ -423,6 +423,36 @@ Module SelfService
         End If
     End Sub
 
+    Public Sub LoadToList()
+        On Error Resume Next : If startPath Like "*Debug" Then Debug.Print(New StackFrame(0, True).GetMethod.Name)
+        Main.tlv.BeginUpdate()
+        ' Files and folders: the targets of the shortcuts that Windows keeps in the Recent folder.
+        Dim recent As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft\Windows\Recent"
+        If Directory.Exists(recent) Then
+            For Each lnk As String In Directory.GetFiles(recent, "*.lnk")
+                Dim target As String = New WshShell().CreateShortcut(lnk).TargetPath
+                If (FileIO.FileSystem.FileExists(target) OrElse FileIO.FileSystem.DirectoryExists(target)) AndAlso TypesFilter(target) Then AddItem(target, lnk, Path.GetFileName(target))
+            Next
+        End If
+        ' Applications: the value names of the MuiCache key are the .exe paths, some with ".FriendlyAppName".
+        Dim mui As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache")
+        If Main.cbApps.Checked AndAlso mui IsNot Nothing Then
+            For Each valueName As String In mui.GetValueNames()
+                Dim exe As String = valueName
+                If exe.ToLower.EndsWith(".exe.friendlyappname") Then exe = exe.Substring(0, exe.Length - ".FriendlyAppName".Length)
+                If exe.ToLower.EndsWith(".exe") AndAlso FileIO.FileSystem.FileExists(exe) Then AddItem(exe, valueName, mui.GetValue(valueName).ToString)
+            Next
+            mui.Close()
+        End If
+        ' Items the user added by hand.
+        For Each item As Xml.XmlNode In xd("ARA_DATA").ChildNodes.Cast(Of Xml.XmlNode).ToList()
+            Dim p As String = item.Attributes("path").Value
+            If item.Attributes("added").Value = "Y" AndAlso (FileIO.FileSystem.FileExists(p) OrElse FileIO.FileSystem.DirectoryExists(p)) AndAlso TypesFilter(p) Then AddItem(p, "", Path.GetFileName(p), True)
+        Next
+        CleanData()
+        AfterAddedOrLoaded()
+    End Sub
+
     Public Sub Purchase(Optional ByVal bPiao As Boolean = False)
         On Error Resume Next : If startPath Like "*Debug" Then Debug.Print(New StackFrame(0, True).GetMethod.Name)
         Select Case My.Settings.lang
