@@ -42,8 +42,9 @@ Module SelfService
     Public Sub UpgradeSettings()
         On Error Resume Next : If startPath Like "*Debug" Then Debug.Print(New StackFrame(0, True).GetMethod.Name)
         If My.Settings.upgraded = False Then
-            ' first time running after upgrade
-            My.Settings.Upgrade()
+            ' first time running after upgrade; Mono keeps no earlier versions to copy from, and its
+            ' Upgrade saves every setting empty, so it runs on .NET alone
+            If Type.GetType("Mono.Runtime") Is Nothing Then My.Settings.Upgrade()
             My.Settings.upgraded = True
             My.Settings.install_date = Today()
             My.Settings.Save()
