@@ -5,7 +5,7 @@ set -o pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/App.Tests/App.Tests.vbproj -nologo -v q || exit 1
 out=tests/App.Tests/bin/Debug/net48
-export MONO_IOMAP=all HOME=$(mktemp -d)
+export MONO_IOMAP=all LANG=C.UTF-8 HOME=$(mktemp -d)
 mono "$out/xunit.console.exe" "$out/App.Tests.dll" -noshadow -parallel none -notrait Child=run "$@" 2>&1 | tee "$HOME/results.txt"
 # Mono may abort while it tears down the program's threads after the runner is done: the summary decides.
 summary=$(grep -E "Total: [0-9]+, Errors: [0-9]+, Failed: [0-9]+" "$HOME/results.txt" | tail -1)
