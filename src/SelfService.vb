@@ -432,12 +432,13 @@ Module SelfService
         If Directory.Exists(recent) Then
             For Each lnk As String In Directory.GetFiles(recent, "*.lnk")
                 Dim target As String = New WshShell().CreateShortcut(lnk).TargetPath
-                If (FileIO.FileSystem.FileExists(target) OrElse FileIO.FileSystem.DirectoryExists(target)) AndAlso TypesFilter(target) Then AddItem(target, lnk, Path.GetFileName(target))
+                ' TypesFilter passes only a file or folder that exists.
+                If TypesFilter(target) Then AddItem(target, lnk, Path.GetFileName(target))
             Next
         End If
         ' Applications: the value names of the MuiCache key are the .exe paths, some with ".FriendlyAppName".
-        Dim mui As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache")
-        If Main.cbApps.Checked AndAlso mui IsNot Nothing Then
+        Dim mui As RegistryKey = If(Main.cbApps.Checked, Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache"), Nothing)
+        If mui IsNot Nothing Then
             For Each valueName As String In mui.GetValueNames()
                 Dim exe As String = valueName
                 If exe.ToLower.EndsWith(".exe.friendlyappname") Then exe = exe.Substring(0, exe.Length - ".FriendlyAppName".Length)
@@ -448,7 +449,7 @@ Module SelfService
         ' Items the user added by hand.
         For Each item As Xml.XmlNode In xd("ARA_DATA").ChildNodes.Cast(Of Xml.XmlNode).ToList()
             Dim p As String = item.Attributes("path").Value
-            If item.Attributes("added").Value = "Y" AndAlso (FileIO.FileSystem.FileExists(p) OrElse FileIO.FileSystem.DirectoryExists(p)) AndAlso TypesFilter(p) Then AddItem(p, "", Path.GetFileName(p), True)
+            If item.Attributes("added").Value = "Y" AndAlso TypesFilter(p) Then AddItem(p, "", Path.GetFileName(p), True)
         Next
         CleanData()
         AfterAddedOrLoaded()

@@ -14,10 +14,41 @@ Namespace IWshRuntimeLibrary
         End Function
     End Class
 
+    ''' <summary>
+    ''' The dates that File and Folder share.
+    ''' </summary>
+    Public MustInherit Class DiskItem
+        Private ReadOnly entry As FileSystemInfo
+
+        Friend Sub New(entry As FileSystemInfo)
+            Me.entry = entry
+        End Sub
+
+        Public ReadOnly Property DateLastAccessed As Date
+            Get
+                Return entry.LastAccessTime
+            End Get
+        End Property
+
+        Public ReadOnly Property DateLastModified As Date
+            Get
+                Return entry.LastWriteTime
+            End Get
+        End Property
+
+        Public ReadOnly Property DateCreated As Date
+            Get
+                Return entry.CreationTime
+            End Get
+        End Property
+    End Class
+
     Public Class File
+        Inherits DiskItem
         Private ReadOnly info As FileInfo
 
         Friend Sub New(info As FileInfo)
+            MyBase.New(info)
             Me.info = info
         End Sub
 
@@ -42,30 +73,14 @@ Namespace IWshRuntimeLibrary
                 Return info.Length
             End Get
         End Property
-
-        Public ReadOnly Property DateLastAccessed As Date
-            Get
-                Return info.LastAccessTime
-            End Get
-        End Property
-
-        Public ReadOnly Property DateLastModified As Date
-            Get
-                Return info.LastWriteTime
-            End Get
-        End Property
-
-        Public ReadOnly Property DateCreated As Date
-            Get
-                Return info.CreationTime
-            End Get
-        End Property
     End Class
 
     Public Class Folder
+        Inherits DiskItem
         Private ReadOnly info As DirectoryInfo
 
         Friend Sub New(info As DirectoryInfo)
+            MyBase.New(info)
             Me.info = info
         End Sub
 
@@ -93,24 +108,6 @@ Namespace IWshRuntimeLibrary
         Public ReadOnly Property Type As String
             Get
                 Return "File folder"
-            End Get
-        End Property
-
-        Public ReadOnly Property DateLastAccessed As Date
-            Get
-                Return info.LastAccessTime
-            End Get
-        End Property
-
-        Public ReadOnly Property DateLastModified As Date
-            Get
-                Return info.LastWriteTime
-            End Get
-        End Property
-
-        Public ReadOnly Property DateCreated As Date
-            Get
-                Return info.CreationTime
             End Get
         End Property
     End Class
