@@ -402,6 +402,13 @@ Partial Public Class Main
         End If
     End Sub
 
+    Private Sub tlv_DoubleClick(sender As Object, e As EventArgs) Handles tlv.DoubleClick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+
+        ' A double-click does what the Open / Run entry does.
+        ToolbarClicked(tsmiRun.Name)
+    End Sub
+
     <DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         Try
