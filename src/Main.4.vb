@@ -239,22 +239,25 @@ Partial Public Class Main
 
         cms.Visible = False
         ' Three drop-downs share this handler, so it branches on the clicked item's Name. The *2
-        ' entries forward to the matching main-menu item to reuse its handler.
+        ' entries hand the matching Add-menu item to that menu's handler.
         Select Case e.ClickedItem.Name
             ' Recycle entries pass False and delete entries pass True.
             Case "tsmiRecRes" : DeleteItems(False)
             Case "tsmiRecSC" : SelfService.DeleteSC(False)
             Case "tsmiDelRes" : DeleteItems(True)
             Case "tsmiDelSC" : SelfService.DeleteSC(True)
-            Case "tsmiFolder2" : tsmiFolder.PerformClick()
-            Case "tsmiFiles2" : tsmiFiles.PerformClick()
-            Case "tsmiDD2" : tsmiDD.PerformClick()
+            Case "tsmiFolder2" : cmsDelAdd_ItemClicked(cmsAdd, New ToolStripItemClickedEventArgs(tsmiFolder))
+            Case "tsmiFiles2" : cmsDelAdd_ItemClicked(cmsAdd, New ToolStripItemClickedEventArgs(tsmiFiles))
+            Case "tsmiDD2" : cmsDelAdd_ItemClicked(cmsAdd, New ToolStripItemClickedEventArgs(tsmiDD))
         End Select
     End Sub
 
     Private Sub Me_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
+        ' LoadLangText and SetTheme find the menus in components, where Mono's
+        ' ContextMenuStrip(IContainer) does not put them; adding one already there changes nothing.
+        For Each menu As ContextMenuStrip In {cms, cmsLicense, cmsHelp, cmsLangs, cmsDel, cmsThemes, cmsAdd} : components.Add(menu) : Next
         LoadLangText()
         LoadSettings()
 

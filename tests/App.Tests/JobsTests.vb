@@ -157,6 +157,19 @@ Public Class JobsTests
                    m.cbAll.Checked = False
                    m.cbAll.Checked = True
                    Assert.NotNull(Ui.Item(f))
+
+                   ' The list's right-click menu: Add > Folder, Files and the drag-and-drop tip.
+                   Dim folder As String = NewDir("picked"), picked As String = NewFile(NewDir("opened"), "picked.txt")
+                   Ui.Reply(Ui.Pick(folder))
+                   Ui.Choose(m.tsmiFolder2)
+                   Assert.True(Ui.Item(folder).Selected)
+                   Assert.Equal("Y", Record(folder).GetAttribute("added"))
+                   Ui.Reply(Ui.Open(picked))
+                   Ui.Choose(m.tsmiFiles2)
+                   Assert.True(Ui.Item(picked).Selected)
+                   Assert.Equal("Y", Record(picked).GetAttribute("added"))
+                   Ui.Choose(m.tsmiDD2)
+                   Assert.Equal(SelfService.Nosa("dad_tip"), Ui.Dialogs.Last)
                End Sub)
     End Sub
 
@@ -373,6 +386,7 @@ Public Class JobsTests
                    Ui.Choose(m.tsmiEggplant)
                    Assert.Equal("Eggplant", My.MySettings.Default.theme)
                    Assert.Equal(Color.FromArgb(106, 98, 123).ToArgb, m.BackColor.ToArgb)
+                   Assert.Equal(m.BackColor, m.tsmiRun.BackColor)
                    Ui.Choose(m.tsmiBlue)
                    Assert.Equal(Color.FromArgb(93, 107, 153).ToArgb, m.BackColor.ToArgb)
                    ' Edit opens Options.
@@ -395,12 +409,14 @@ Public Class JobsTests
                        For Each c As Control In m.pFilter.Controls
                            If c.AccessibleDescription <> "" Then Assert.NotEqual(c.AccessibleDescription, c.Text)
                        Next
-                       For Each mi As ToolStripMenuItem In m.cms.Items.OfType(Of ToolStripMenuItem)
-                           Assert.NotEqual(mi.AccessibleDescription, mi.Text)
+                       ' The context menus follow too, down to the list's Add submenu.
+                       For Each mi As ToolStripMenuItem In {m.tsmiRun, m.tsmiFolder2, m.tsmiLBuy, m.tsmiHelp}
+                           Assert.Equal(SelfService.Nosa(mi.AccessibleDescription), mi.Text)
                        Next
                    Next
                    Assert.Equal("en", My.MySettings.Default.lang)
                    Assert.Equal("Applications", m.cbApps.Text)
+                   Assert.Equal("Open / Run", m.tsmiRun.Text)
                    ' The last entry opens the translation page.
                    Ui.TakeLaunched()
                    Ui.Choose(m.cmsLangs.Items(m.cmsLangs.Items.Count - 1))

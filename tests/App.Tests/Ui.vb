@@ -163,6 +163,16 @@ Public Class Ui
                End Sub
     End Function
 
+    ''' <summary>Types the file's path into a file dialog and presses Open.</summary>
+    Public Shared Function Open(file As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+                   Dim owner As Object = f.GetType().GetField("owner", flags Or BindingFlags.FlattenHierarchy).GetValue(f)
+                   CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), ComboBox).Text = file
+                   GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(owner, {owner, EventArgs.Empty})
+               End Sub
+    End Function
+
     Private Shared Sub AnswerDialogs(sender As Object, e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal AndAlso f.Visible AndAlso answered.ContainsKey(f) AndAlso Now - answered(f) > TimeSpan.FromSeconds(5) Then
