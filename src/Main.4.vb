@@ -258,8 +258,9 @@ Partial Public Class Main
         ' LoadLangText and SetTheme find the menus in components, where Mono's
         ' ContextMenuStrip(IContainer) does not put them; adding one already there changes nothing.
         For Each menu As ContextMenuStrip In {cms, cmsLicense, cmsHelp, cmsLangs, cmsDel, cmsThemes, cmsAdd} : components.Add(menu) : Next
-        LoadLangText()
+        ' Settings first, so that on the first start the header arrow shows the default sort.
         LoadSettings()
+        LoadLangText()
 
         il.Images.Add(My.Resources.folder16)
 
@@ -403,6 +404,16 @@ Partial Public Class Main
                 SelfService.ManuallyAdd(x)
             Next
         End If
+    End Sub
+
+    Private Sub tlv_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles tlv.ColumnClick
+        If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
+
+        ' The list has sorted itself; the choice is kept and LoadLangText moves the arrow.
+        My.Settings.sort_col = tlv.SortColumn
+        My.Settings.sort_order = tlv.Sorting
+        My.Settings.Save()
+        LoadLangText()
     End Sub
 
     Private Sub tlv_DoubleClick(sender As Object, e As EventArgs) Handles tlv.DoubleClick

@@ -97,6 +97,8 @@ Partial Public Class Main
                 .sort_col = 5
                 .sort_order = SortOrder.Descending
             End If
+            tlv.SortColumn = .sort_col
+            tlv.Sorting = .sort_order
             ' Saving now keeps the defaults, so the first-run branch and the Run entry are not
             ' repeated on the next start.
             .Save()

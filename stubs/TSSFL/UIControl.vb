@@ -10,18 +10,19 @@ Namespace TSSFL.UIControl
     Public Class TListView
         Inherits ListView
 
-        Private ReadOnly sorter As New ColumnSorter
+        ''' <summary>The column the list is sorted by; Sorting gives the direction.</summary>
+        Public Property SortColumn As Integer
 
         Public Sub New()
-            ListViewItemSorter = sorter
+            ListViewItemSorter = New ColumnSorter(Me)
         End Sub
 
         Protected Overrides Sub OnColumnClick(e As ColumnClickEventArgs)
-            If sorter.Column = e.Column Then
-                sorter.Descending = Not sorter.Descending
+            If SortColumn = e.Column Then
+                Sorting = If(Sorting = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
             Else
-                sorter.Column = e.Column
-                sorter.Descending = False
+                SortColumn = e.Column
+                Sorting = SortOrder.Ascending
             End If
             Sort()
             MyBase.OnColumnClick(e)
@@ -30,18 +31,21 @@ Namespace TSSFL.UIControl
         Private Class ColumnSorter
             Implements IComparer
 
-            Public Column As Integer
-            Public Descending As Boolean = True
+            Private ReadOnly owner As TListView
+
+            Public Sub New(owner As TListView)
+                Me.owner = owner
+            End Sub
 
             Public Function Compare(x As Object, y As Object) As Integer Implements IComparer.Compare
                 Dim a As ListViewItem.ListViewSubItem = SubItemOf(x), b As ListViewItem.ListViewSubItem = SubItemOf(y)
                 Dim result As Integer = CompareSubItems(a, b)
-                Return If(Descending, -result, result)
+                Return If(owner.Sorting = SortOrder.Descending, -result, result)
             End Function
 
             Private Function SubItemOf(item As Object) As ListViewItem.ListViewSubItem
                 Dim lvi As ListViewItem = CType(item, ListViewItem)
-                If Column < lvi.SubItems.Count Then Return lvi.SubItems(Column)
+                If owner.SortColumn < lvi.SubItems.Count Then Return lvi.SubItems(owner.SortColumn)
                 Return Nothing
             End Function
 

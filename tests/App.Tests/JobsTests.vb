@@ -135,14 +135,31 @@ Public Class JobsTests
         Ui.Run(Sub()
                    Dim m As Main = Ui.MainForm
                    Dim s = Listed()
-                   Dim order = Function() {s.Doc, s.Folder, s.Img}.Select(Function(p) m.tlv.Items.IndexOf(Ui.Item(p))).ToArray()
-                   Ui.Raise(m.tlv, "OnColumnClick", New ColumnClickEventArgs(2))
-                   Dim first As Integer() = order()
+                   ' 2 when the file, the folder and the image stand in that order, -2 when reversed.
+                   Dim direction = Function()
+                                       Dim at As Integer() = {s.Doc, s.Folder, s.Img}.Select(Function(p) m.tlv.Items.IndexOf(Ui.Item(p))).ToArray()
+                                       Return Math.Sign(at(1) - at(0)) + Math.Sign(at(2) - at(1))
+                                   End Function
+                   File.SetLastAccessTime(s.Img, Now.AddDays(3)) : Directory.SetLastAccessTime(s.Folder, Now.AddDays(2)) : File.SetLastAccessTime(s.Doc, Now.AddDays(1))
+                   ' A first start: the most recently accessed first.
+                   My.MySettings.Default.sort_col = 0 : My.MySettings.Default.sort_order = SortOrder.None
+                   Ui.Raise(m, "OnShown", EventArgs.Empty)
+                   Assert.EndsWith(" ▼", m.chAccessed.Text)
+                   Assert.Equal(-2, direction())
                    ' 5 bytes < 100 bytes < 2 KB, whatever the text says.
-                   Assert.True(first(0) < first(1) AndAlso first(1) < first(2))
                    Ui.Raise(m.tlv, "OnColumnClick", New ColumnClickEventArgs(2))
-                   Dim second As Integer() = order()
-                   Assert.True(second(0) > second(1) AndAlso second(1) > second(2))
+                   Assert.Equal(2, direction())
+                   Assert.EndsWith(" ▲", m.chSize.Text)
+                   Assert.DoesNotContain("▼", m.chAccessed.Text)
+                   Ui.Raise(m.tlv, "OnColumnClick", New ColumnClickEventArgs(2))
+                   Assert.EndsWith(" ▼", m.chSize.Text)
+                   Assert.Equal(-2, direction())
+                   ' The next start keeps the choice.
+                   m.tlv.SortColumn = 2 : m.tlv.Sorting = SortOrder.Ascending
+                   My.MySettings.Default.Reload()
+                   Ui.Raise(m, "OnShown", EventArgs.Empty)
+                   Assert.EndsWith(" ▼", m.chSize.Text)
+                   Assert.Equal(-2, direction())
                End Sub)
     End Sub
 
