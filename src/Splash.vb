@@ -54,22 +54,25 @@ Public Class Splash
     Private Sub ShowProgress()
         If Not startPath Like "*Debug" Then On Error Resume Next
         While Visible
-            Select Case lProgress.Text
-                Case Nosa("load_res")
-                    lProgress.Text = $"{Nosa("load_res")} >"
-                Case $"{Nosa("load_res")} >"
-                    lProgress.Text = $"{Nosa("load_res")} > >"
-                Case $"{Nosa("load_res")} > >"
-                    lProgress.Text = $"{Nosa("load_res")} > > >"
-                Case $"{Nosa("load_res")} > > >"
-                    lProgress.Text = $"{Nosa("load_res")} > > > >"
-                Case $"{Nosa("load_res")} > > > >"
-                    lProgress.Text = $"{Nosa("load_res")} > > > > >"
-                Case $"{Nosa("load_res")} > > > > >"
-                    lProgress.Text = $"{Nosa("load_res")} > > > > > >"
-                Case $"{Nosa("load_res")} > > > > > >"
-                    lProgress.Text = $"{Nosa("load_res")} >"
-            End Select
+            ' The label belongs to the form's thread, so the text is changed there.
+            Invoke(Sub()
+                Select Case lProgress.Text
+                    Case Nosa("load_res")
+                        lProgress.Text = $"{Nosa("load_res")} >"
+                    Case $"{Nosa("load_res")} >"
+                        lProgress.Text = $"{Nosa("load_res")} > >"
+                    Case $"{Nosa("load_res")} > >"
+                        lProgress.Text = $"{Nosa("load_res")} > > >"
+                    Case $"{Nosa("load_res")} > > >"
+                        lProgress.Text = $"{Nosa("load_res")} > > > >"
+                    Case $"{Nosa("load_res")} > > > >"
+                        lProgress.Text = $"{Nosa("load_res")} > > > > >"
+                    Case $"{Nosa("load_res")} > > > > >"
+                        lProgress.Text = $"{Nosa("load_res")} > > > > > >"
+                    Case $"{Nosa("load_res")} > > > > > >"
+                        lProgress.Text = $"{Nosa("load_res")} >"
+                End Select
+            End Sub)
             Thread.Sleep(400)
         End While
     End Sub

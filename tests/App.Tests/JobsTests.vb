@@ -50,6 +50,8 @@ Public Class JobsTests
                    Assert.True(m.Visible)
                    Assert.Equal("en", My.MySettings.Default.lang)
                    Assert.Equal("See More Properties of Recent Used Resources", My.MyProject.Forms.Splash.lIntro.Text)
+                   Assert.StartsWith("Loading resources, please wait >", My.MyProject.Forms.Splash.lProgress.Text)
+                   Assert.DoesNotContain(False, Ui.ProgressOnProgramThread)
                    Assert.StartsWith("Name", m.chName.Text)
                    Assert.Contains("[Trial version, days left: 16, <F5> Purchase License]", m.Text)
                    Assert.True(m.cbAll.Checked AndAlso m.cbApps.Checked AndAlso m.cbOthers.Checked)

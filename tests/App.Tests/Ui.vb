@@ -16,6 +16,8 @@ Public Class Ui
 
     ''' <summary>The texts of the dialogs answered, in order.</summary>
     Public Shared ReadOnly Dialogs As New List(Of String)
+    ''' <summary>For each change of the splash's progress text, whether the program's thread made it.</summary>
+    Public Shared ReadOnly ProgressOnProgramThread As New List(Of Boolean)
     Public Shared ReadOnly Scratch As String = Path.Combine(Path.GetTempPath(), "ara-tests-" & Process.GetCurrentProcess().Id)
     Public Shared ReadOnly Recent As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Microsoft/Windows/Recent"
     Public Shared ReadOnly Launched As String = Path.Combine(Scratch, "launched.log")
@@ -93,6 +95,7 @@ Public Class Ui
         My.MySettings.Default.u_ver = "http://127.0.0.1:" & FreePort() & "/latestver.txt"
         Startup()
         Dim splash As Splash = My.MyProject.Forms.Splash
+        AddHandler splash.lProgress.TextChanged, Sub() ProgressOnProgramThread.Add(Thread.CurrentThread Is programThread)
         splash.Show()
         Wait(300)
         splash.Hide()
