@@ -19,9 +19,9 @@ Partial Public Class Main
         End If
 
         With My.Settings
-            ' A column width below 1 is taken to mean no settings were ever saved, so this branch
-            ' is the first-run setup.
-            If .width_name < 1 Then
+            ' The first three column widths summing below 1 are taken to mean no settings were ever
+            ' saved, so this branch is the first-run setup.
+            If .width_name + .width_path + .width_size < 1 Then
                 .window_width = 1024
                 .window_height = 700
                 ' Me.Width is still the form's current width here, not the 1024 just stored,
