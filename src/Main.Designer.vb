@@ -965,7 +965,7 @@ Partial Class Main
         Me.tsmiAdd.Image = Global.My.Resources.Resources.add32
         Me.tsmiAdd.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.tsmiAdd.Name = "tsmiAdd"
-        Me.tsmiAdd.ShortcutKeys = System.Windows.Forms.Keys.Delete
+        Me.tsmiAdd.ShortcutKeys = System.Windows.Forms.Keys.Insert
         Me.tsmiAdd.Size = New System.Drawing.Size(241, 38)
         Me.tsmiAdd.Text = "Add resources manually"
         '
