@@ -43,8 +43,8 @@ Public Class Options
                         ic = TFile.GetFileIcon(p, TFile.IconSize.Small, False)
                         If ic IsNot Nothing Then il.Images.Add(ic)
                         ' File icons are appended after the folder icon that Me_Shown puts at
-                        ' index 0.
-                        li.ImageIndex = il.Images.Count - 1
+                        ' index 0; a file without an icon shows none.
+                        If ic IsNot Nothing Then li.ImageIndex = il.Images.Count - 1
                     Else
                         li.ImageIndex = 0
                     End If
@@ -89,7 +89,8 @@ Public Class Options
     Private Sub Me_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         If Not startPath Like "*Debug" Then On Error Resume Next
         cbFont.Items.Clear()
-        Dim ffam() As System.Drawing.FontFamily = New System.Drawing.Text.InstalledFontCollection().Families
+        Dim fonts As New System.Drawing.Text.InstalledFontCollection()
+        Dim ffam() As System.Drawing.FontFamily = fonts.Families : fonts.Dispose()
         For Each f As System.Drawing.FontFamily In ffam : cbFont.Items.Add(f.Name) : Next
         tlv.Items.Clear()
         tlv.Items.Add(SelfService.Nosa("preview") + ".jpg") : tlv.Items(0).SubItems.Add("F:\test-pictures")
@@ -110,7 +111,7 @@ Public Class Options
             Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Advanced Recent Access", startPath + "\Advanced Recent Access.exe", RegistryValueKind.String)
         Else
             Dim regkey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run", True)
-            regkey.DeleteValue("Advanced Recent Access", False)
+            regkey.DeleteValue("Advanced Recent Access", False) : regkey.Close()
         End If
         My.Settings.start_pos = IIf(rbLast.Checked, "L", "T").ToString
         My.Settings.refresh = CInt(nudRef.Value)
@@ -141,6 +142,8 @@ Public Class Options
             End If
         End If
         My.Settings.Save()
+        ' An error skipped above keeps the dialog open and is shown in place of the success.
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation) : Exit Sub
         MsgBox(SelfService.Nosa("save_succ"), MsgBoxStyle.Information) : Me.Close()
     End Sub
 
