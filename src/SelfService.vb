@@ -253,7 +253,9 @@ Module SelfService
                         Main.tlv.Items.Remove(Item)
                     ElseIf Item.Name Like "*.exe" Then
                         ' app
-                        Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache", True).DeleteValue(Item.SubItems("path").Tag.ToString)
+                        Using muiCache As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Classes\Local Settings\Software\Microsoft\Windows\Shell\MuiCache", True)
+                            muiCache.DeleteValue(Item.SubItems("path").Tag.ToString)
+                        End Using
                         allItems.Remove(Item)
                         Main.tlv.Items.Remove(Item)
                     Else
@@ -377,9 +379,8 @@ Module SelfService
                 Dim fileIcon As Drawing.Icon = TFile.GetFileIcon(targetPath, TFile.IconSize.Small, False)
                 If fileIcon IsNot Nothing Then Main.il.Images.Add(fileIcon)
                 lvi.Text = itemText
-                ' This assumes the icon was just added; if GetFileIcon returns Nothing, the item
-                ' takes whatever image was last in the list.
-                lvi.ImageIndex = Main.il.Images.Count - 1
+                ' The icon just added is the last in the list; a file without an icon shows none.
+                If fileIcon IsNot Nothing Then lvi.ImageIndex = Main.il.Images.Count - 1
                 lvi.SubItems("path").Text = file.ParentFolder.Path
                 lvi.SubItems("times").Text = xe.GetAttribute("times")
                 lvi.SubItems("type").Text = file.Type
@@ -621,6 +622,7 @@ Module SelfService
                 ' ".docx." in a type list; a file with no extension gives "." and counts only
                 ' under Others.
                 Ext = Path.GetExtension(targetPath.ToLower) & "."
+                If Ext.Length < 2 Then Return .cbOthers.Checked
                 If .cbDocs.Checked Then If My.Settings.doc_types.Contains(Ext) Then Return True
                 If .cbImages.Checked Then If My.Settings.image_types.Contains(Ext) Then Return True
                 If .cbAudio.Checked Then If My.Settings.audio_types.Contains(Ext) Then Return True

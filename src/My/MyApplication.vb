@@ -17,7 +17,7 @@ Namespace My
 
         Private Sub Me_Startup(sender As Object, e As ApplicationServices.StartupEventArgs) Handles Me.Startup
             On Error Resume Next
-            Dim trackDocs As Object = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced").GetValue("Start_TrackDocs")
+            Dim trackDocs As Object = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", Nothing)
             If trackDocs IsNot Nothing Then
                 If CInt(trackDocs) = 0 Then
                     If MsgBox(SelfService.Nosa("turnon_recent"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
@@ -26,7 +26,7 @@ Namespace My
                 End If
                 ' Reads the value again, so the notice also shows when the user declined or the
                 ' write did not take effect.
-                If CInt(Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced").GetValue("Start_TrackDocs")) = 0 Then
+                If CInt(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", Nothing)) = 0 Then
                     MsgBox(SelfService.Nosa("turn_recent_again"), MsgBoxStyle.Information)
                 End If
             End If
