@@ -629,7 +629,6 @@ Module SelfService
                 If .cbVideos.Checked Then If My.Settings.video_types.Contains(Ext) Then Return True
                 If .cbComs.Checked Then If My.Settings.comed_types.Contains(Ext) Then Return True
                 If .cbOthers.Checked Then
-                    If Ext.Length < 2 Then Return True
                     If Not _
                         String.Concat(My.Settings.audio_types, My.Settings.video_types, _
                                       My.Settings.doc_types, My.Settings.image_types, _
