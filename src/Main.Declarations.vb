@@ -35,4 +35,9 @@ Partial Public Class Main
     Friend WithEvents tsmiFolder2 As ToolStripMenuItem
     Friend WithEvents tsmiFiles2 As ToolStripMenuItem
     Friend WithEvents tsmiDD2 As ToolStripMenuItem
+    ''' <summary>
+    ''' WithEvents lets Handles clauses in this partial class bind to these controls.
+    ''' </summary>
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiEdit As System.Windows.Forms.ToolStripMenuItem
 End Class
