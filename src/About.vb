@@ -13,7 +13,7 @@ Public Class About
 
         ' An empty licence type means the trial branch.
         If Declarer.licenseType.Length > 0 Then
-            Me.lLicensed.Text = SelfService.Nosa("licensed_to")
+            Me.lLicensed.Text = SelfService.LangText("licensed_to")
             ' Single-user style types show the user first and fall back to the company; TM and EP
             ' do the reverse. Any other non-empty type leaves lCUName text unchanged.
             If General.InStrings(Declarer.licenseType, {"SG", "PS", "HM"}) Then
@@ -29,12 +29,12 @@ Public Class About
             Me.lCUName.ForeColor = Color.FromArgb(0, 174, 29)
             Me.lLicenseType.ForeColor = Color.FromArgb(0, 174, 29)
         Else
-            Me.lLicensed.Text = SelfService.Nosa("trial_version")
+            Me.lLicensed.Text = SelfService.LangText("trial_version")
             ' The trial lasts 16 days: usedDays 10 shows 6 left; 16 or more shows expired.
             If Declarer.usedDays >= 16 Then
-                Me.lCUName.Text = SelfService.Nosa("expired")
+                Me.lCUName.Text = SelfService.LangText("expired")
             Else
-                Me.lCUName.Text = SelfService.Nosa("trial_left") & (16 - Declarer.usedDays).ToString
+                Me.lCUName.Text = SelfService.LangText("trial_left") & (16 - Declarer.usedDays).ToString
             End If
             Me.lCUName.ForeColor = Color.FromArgb(243, 82, 37)
             Me.lLicenseType.ForeColor = Color.FromArgb(243, 82, 37)
@@ -100,13 +100,13 @@ Public Class About
     Private Sub LoadLangText()
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
-        Me.Text = SelfService.Nosa("about") & "Advanced Recent Access"
-        Me.lMember.Text = SelfService.Nosa("twes")
-        Me.lVer.Text = SelfService.Nosa("version") & Declarer.MAIN_VER & " (" & SelfService.Nosa("build") & Declarer.BUILD_VER & ")"
-        Me.lCopyright.Text = SelfService.Nosa("copyright") & Declarer.copyright & " ZaldaNor Software Limited. " & SelfService.Nosa("rights")
+        Me.Text = SelfService.LangText("about") & "Advanced Recent Access"
+        Me.lMember.Text = SelfService.LangText("twes")
+        Me.lVer.Text = SelfService.LangText("version") & Declarer.MAIN_VER & " (" & SelfService.LangText("build") & Declarer.BUILD_VER & ")"
+        Me.lCopyright.Text = SelfService.LangText("copyright") & Declarer.copyright & " ZaldaNor Software Limited. " & SelfService.LangText("rights")
 
-        Me.tt.SetToolTip(Me.pbCompLogo, SelfService.Nosa("comp_home"))
-        Me.tt.SetToolTip(Me.pbProdLogo, SelfService.Nosa("prod_home"))
+        Me.tt.SetToolTip(Me.pbCompLogo, SelfService.LangText("comp_home"))
+        Me.tt.SetToolTip(Me.pbProdLogo, SelfService.LangText("prod_home"))
 
         ' Right-aligns the logo 3 px in from the panel edge: 600 - 132 - 3 = 465.
         Me.pbCompLogo.Left = Me.p.Width - Me.pbCompLogo.Width - 3

@@ -43,13 +43,13 @@ Partial Public Class Main
             ' With an empty list, only these commands may run. This set must stay equal to the one
             ' used for the no-selection check below.
             If Not General.InStrings(controlName, New String() {"lLicense", "lHelp", "lLang", "lOpt", "lThemes", "lHideShow", "lRefresh", "tsmiRefresh", "lAdd"}) Then
-                MsgBox(Nosa("no_data"), vbInformation)
+                MsgBox(LangText("no_data"), vbInformation)
                 Exit Sub
             End If
         End If
         If tlv.SelectedItems.Count < 1 Then
             If Not General.InStrings(controlName, New String() {"lLicense", "lHelp", "lLang", "lOpt", "lThemes", "lHideShow", "lRefresh", "tsmiRefresh", "lAdd"}) Then
-                MsgBox(Nosa("sel_item"), vbInformation)
+                MsgBox(LangText("sel_item"), vbInformation)
                 Exit Sub
             End If
         End If
@@ -69,7 +69,7 @@ Partial Public Class Main
                 Next
                 tlv.EndUpdate()
 
-                MsgBox(Nosa("show_again"), vbInformation)
+                MsgBox(LangText("show_again"), vbInformation)
             Case "lRefresh", "tsmiRefresh"
                 ' Refresh reuses the timer's handler, so it reloads exactly as a timed refresh
                 ' does.
@@ -95,7 +95,7 @@ Partial Public Class Main
                 ' 127 + 71 + 151 = 349. Otherwise the user is offered the purchase flow and the
                 ' process ends whatever they answer.
                 If Not Math.Abs(CInt(New FileInfo(Application.ExecutablePath).Length / 1024) - 127 - 71 - 151) <= 3 Then
-                    If MsgBox(Nosa("09ADb738rafsdpf qwrr78ife &*&qa239 rfyof 34ffay732".Replace("09AD", "").Replace("738rafsd", "").Replace("f qwrr78", "").Replace("fe &*&q", "").Replace("239 rfy", "").Replace("f 34ffay732", "")), MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Advanced Recent Access") = MsgBoxResult.Yes Then
+                    If MsgBox(LangText("09ADb738rafsdpf qwrr78ife &*&qa239 rfyof 34ffay732".Replace("09AD", "").Replace("738rafsd", "").Replace("f qwrr78", "").Replace("fe &*&q", "").Replace("239 rfy", "").Replace("f 34ffay732", "")), MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Advanced Recent Access") = MsgBoxResult.Yes Then
                         Purchase(True)
                     End If
                     End
@@ -150,7 +150,7 @@ Partial Public Class Main
                 Next
                 Clipboard.Clear()
                 Clipboard.SetText(paths)
-                MsgBox(Nosa("copied_path"), vbInformation)
+                MsgBox(LangText("copied_path"), vbInformation)
             Case "lCopy", "tsmiCopy"
                 CopyItems()
             Case "lMove", "tsmiMove"
@@ -160,7 +160,7 @@ Partial Public Class Main
                 ' Only the first selected item is renamed, even when several are selected.
                 RenameItem(tlv.SelectedItems(0))
             Case "lResetTimes", "tsmiResetTimes"
-                If MsgBox(Nosa("reset_times_cfm"), vbQuestion + vbYesNoCancel) = MsgBoxResult.Yes Then
+                If MsgBox(LangText("reset_times_cfm"), vbQuestion + vbYesNoCancel) = MsgBoxResult.Yes Then
                     For Each page As ListViewItem In tlv.SelectedItems
                         ' Reset sets the count to 1, not 0.
                         page.SubItems("times").Text = "1"
@@ -193,7 +193,7 @@ Partial Public Class Main
                     For Each tName As String In names
                         tName = tName.Replace("~", "").Replace("!", "").Replace("@", "").Replace("#", "").Replace("$", "").Replace("%", "").Replace("^", "").Replace("&", "").Replace("*", "").Replace("(", "").Replace(")", "").ToLower
                         If licUser.ToLower.Contains(tName) OrElse licCompany.ToLower.Contains(tName) Then
-                            If MsgBox(Nosa("$%^%$b*NU*67p()W%^i#*(#awwea[]fewpfwof234r09832".Replace("$%^%$", "").Replace("*NU*67", "").Replace("()W%^", "").Replace("#*(#awwe", "").Replace("[]fewpfw", "").Replace("f234r09832", "")), MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Advanced Recent Access") = MsgBoxResult.Yes Then
+                            If MsgBox(LangText("$%^%$b*NU*67p()W%^i#*(#awwea[]fewpfwof234r09832".Replace("$%^%$", "").Replace("*NU*67", "").Replace("()W%^", "").Replace("#*(#awwe", "").Replace("[]fewpfw", "").Replace("f234r09832", "")), MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "Advanced Recent Access") = MsgBoxResult.Yes Then
                                 Purchase(True)
                             End If
                             End
@@ -259,7 +259,7 @@ Partial Public Class Main
 
     Private Sub CopyItems()
         Dim fbd As New FolderBrowserDialog
-        fbd.Description = Nosa("copy_res3")
+        fbd.Description = LangText("copy_res3")
         fbd.ShowDialog()
 
         ' A cancelled dialog leaves SelectedPath empty, and nothing is copied.
@@ -282,7 +282,7 @@ Partial Public Class Main
 
     Private Sub RenameItem(ByVal item As ListViewItem)
         Dim oldPath As String = item.Tag.ToString
-        Dim newName As String = InputBox(Nosa("rename2"), , Path.GetFileName(oldPath)).Trim
+        Dim newName As String = InputBox(LangText("rename2"), , Path.GetFileName(oldPath)).Trim
 
         ' An empty or unchanged name leaves everything as it is.
         If newName.Length < 1 OrElse newName = Path.GetFileName(oldPath) Then Exit Sub
@@ -311,12 +311,12 @@ Partial Public Class Main
     Private Sub MoveItems()
         ' Executables may not be moved.
         If HasAppSelected() Then
-            MsgBox(Nosa("not_allowed_exe"), vbInformation)
+            MsgBox(LangText("not_allowed_exe"), vbInformation)
             Exit Sub
         End If
 
         Dim fbd As New FolderBrowserDialog
-        fbd.Description = Nosa("move_res3")
+        fbd.Description = LangText("move_res3")
         fbd.ShowDialog()
 
         ' A cancelled dialog leaves SelectedPath empty, and nothing is moved.
@@ -348,15 +348,15 @@ Partial Public Class Main
         If HasAppSelected() Then
             ' Applications are not deleted here. The user is offered Programs and Features
             ' instead.
-            If MsgBox(Nosa("no_del_unin"), vbQuestion + vbYesNoCancel) = vbYes Then Shell("control appwiz.cpl", AppWinStyle.NormalFocus, False)
+            If MsgBox(LangText("no_del_unin"), vbQuestion + vbYesNoCancel) = vbYes Then Shell("control appwiz.cpl", AppWinStyle.NormalFocus, False)
             Exit Sub
         End If
 
 
         Dim msg As String = String.Empty
 
-        If permanently Then : msg = Nosa("del_prompt")
-        Else : msg = Nosa("rec_prompt")
+        If permanently Then : msg = LangText("del_prompt")
+        Else : msg = LangText("rec_prompt")
         End If
 
         If MsgBox(msg, vbYesNoCancel + vbQuestion) = vbYes Then

@@ -16,22 +16,22 @@ Partial Public Class Main
                 SelfService.LoadMenusText(ico)
             End If
         Next
-        tsmiAbout.Text = SelfService.Nosa("about") & "Advanced Recent Access"
+        tsmiAbout.Text = SelfService.LangText("about") & "Advanced Recent Access"
 
         ' The header texts are reset here, so the sort arrow added below appears once per load
         ' instead of piling up.
-        chName.Text = SelfService.Nosa("name")
-        chPath.Text = SelfService.Nosa("path")
-        chSize.Text = SelfService.Nosa("size")
-        chTimes.Text = SelfService.Nosa("times")
-        chType.Text = SelfService.Nosa("type")
-        chAccessed.Text = SelfService.Nosa("acc_date")
-        chModified.Text = SelfService.Nosa("modi_date")
-        chCreated.Text = SelfService.Nosa("crea_date")
+        chName.Text = SelfService.LangText("name")
+        chPath.Text = SelfService.LangText("path")
+        chSize.Text = SelfService.LangText("size")
+        chTimes.Text = SelfService.LangText("times")
+        chType.Text = SelfService.LangText("type")
+        chAccessed.Text = SelfService.LangText("acc_date")
+        chModified.Text = SelfService.LangText("modi_date")
+        chCreated.Text = SelfService.LangText("crea_date")
         If My.Settings.hide_buttons = True Then
-            tt.SetToolTip(lHideShow, SelfService.Nosa("show_buttons"))
+            tt.SetToolTip(lHideShow, SelfService.LangText("show_buttons"))
         Else
-            tt.SetToolTip(lHideShow, SelfService.Nosa("hide_buttons"))
+            tt.SetToolTip(lHideShow, SelfService.LangText("hide_buttons"))
         End If
         If My.Settings.sort_order = SortOrder.Ascending Then
             With tlv.Columns.Item(My.Settings.sort_col)
@@ -64,7 +64,7 @@ Partial Public Class Main
             .Items.Add("简体中文")
             .Items.Add("繁體中文")
             .Items.Add("-")
-            .Items.Add(SelfService.Nosa("free_key"))
+            .Items.Add(SelfService.LangText("free_key"))
         End With
 
         Dim mnuItem As ToolStripMenuItem
@@ -138,7 +138,6 @@ Partial Public Class Main
         Me_Resize(Me, New EventArgs)
     End Sub
 
-    'Nosa = Ngôn ngữ
     Private Sub cmsLangs_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles cmsLangs.ItemClicked
         If Not Declarer.startPath Like "*Debug" Then On Error Resume Next
 
@@ -183,7 +182,7 @@ Partial Public Class Main
             Case "繁體中文"
                 My.Settings.lang = "tc"
             ' This case compares against the translated label of the current language.
-            Case SelfService.Nosa("free_key")
+            Case SelfService.LangText("free_key")
                 SelfService.OpenRes(My.Settings.u_translate)
         End Select
         My.Settings.Save()
@@ -268,7 +267,7 @@ Partial Public Class Main
             ' With no license, from the 16th used day this prompt appears on every start. Only Yes
             ' opens the purchase; No and Cancel continue into the app.
             If Declarer.usedDays >= 16 Then
-                If MsgBox(SelfService.Nosa("dear_user") & vbNewLine & vbNewLine & SelfService.Nosa("expired") & vbNewLine & vbNewLine & SelfService.Nosa("ask_purchase"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Yes Then SelfService.Purchase(False)
+                If MsgBox(SelfService.LangText("dear_user") & vbNewLine & vbNewLine & SelfService.LangText("expired") & vbNewLine & vbNewLine & SelfService.LangText("ask_purchase"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Yes Then SelfService.Purchase(False)
             End If
         End If
 
@@ -363,7 +362,7 @@ Partial Public Class Main
         If e.CloseReason = CloseReason.UserClosing Then
             ' Only a close started by the user asks for confirmation; any answer but Yes keeps the
             ' form open.
-            If MsgBox(SelfService.Nosa("ask_exit"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then e.Cancel = True
+            If MsgBox(SelfService.LangText("ask_exit"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then e.Cancel = True
         End If
         If Not e.Cancel Then SaveSettings()
     End Sub
@@ -373,7 +372,7 @@ Partial Public Class Main
 
         If My.Settings.hide_buttons = True Then
             lHideShow.Image = My.Resources.expand16
-            tt.SetToolTip(lHideShow, SelfService.Nosa("show_buttons"))
+            tt.SetToolTip(lHideShow, SelfService.LangText("show_buttons"))
             ' With buttons hidden, the list reaches 9 px above the bottom. Otherwise it stops 4 px
             ' above the language button.
             tlv.Height = Me.ClientSize.Height - tlv.Top - 9
@@ -381,7 +380,7 @@ Partial Public Class Main
             lThemes.Visible = False : lLicense.Visible = False
         Else
             lHideShow.Image = My.Resources.shrink16
-            tt.SetToolTip(lHideShow, SelfService.Nosa("hide_buttons"))
+            tt.SetToolTip(lHideShow, SelfService.LangText("hide_buttons"))
             tlv.Height = lLang.Top - 4 - tlv.Top
             lLang.Visible = True
             lThemes.Visible = True : lLicense.Visible = True

@@ -121,7 +121,7 @@ Partial Public Class Main
 
                 ' With errors being skipped, AfterPrompt still runs when the version check throws,
                 ' so the wait prompt is cleared.
-                WaitPrompt(Nosa("checking_new"), Me, lProgress)
+                WaitPrompt(LangText("checking_new"), Me, lProgress)
                 CheckLatestVer(False)
                 AfterPrompt(Me, lProgress)
 
@@ -256,7 +256,7 @@ Partial Public Class Main
             Case "tsmiFiles"
 
                 Dim ofd As New OpenFileDialog
-                ofd.Filter = Nosa("all_files")
+                ofd.Filter = LangText("all_files")
                 ofd.Multiselect = True
                 ofd.ShowDialog()
 
@@ -269,7 +269,7 @@ Partial Public Class Main
 
             Case "tsmiDD"
 
-                MsgBox(Nosa("dad_tip"), MsgBoxStyle.Information)
+                MsgBox(LangText("dad_tip"), MsgBoxStyle.Information)
 
         End Select
 
@@ -293,12 +293,12 @@ Partial Public Class Main
                 ' A rejected key (ERR_KEY) prompts again; every other error leaves the handler.
                 ' Only an empty result leaves the loop and accepts the key.
                 Do
-                    tmp = InputBox(Nosa("input_key_prompt")).Trim
+                    tmp = InputBox(LangText("input_key_prompt")).Trim
                     ' An empty entry or Cancel on the input box stops without changing the stored
                     ' key.
                     If tmp.Length < 1 Then Exit Sub
 
-                    WaitPrompt(Nosa("verifying"), Me, lProgress)
+                    WaitPrompt(LangText("verifying"), Me, lProgress)
                     Dim res As String = TSSFL.Utility.General.VerifyLicense(tmp, "ARA", licCompany, licUser, licenseType, licensedPCs, licExpire)
                     AfterPrompt(Me, lProgress)
 
@@ -308,15 +308,15 @@ Partial Public Class Main
                     If res.Length > 0 Then
 
                         Select Case res
-                            Case "ERR_KEY" : MsgBox(Nosa("error_key"), MsgBoxStyle.Exclamation)
-                            Case "ERR_CONN" : MsgBox(Nosa("internet_err"), MsgBoxStyle.Exclamation) : Exit Sub
+                            Case "ERR_KEY" : MsgBox(LangText("error_key"), MsgBoxStyle.Exclamation)
+                            Case "ERR_CONN" : MsgBox(LangText("internet_err"), MsgBoxStyle.Exclamation) : Exit Sub
                             Case "ERR_TIME"
                                 ' Yes opens the purchase flow by clicking tsmiLBuy, which
                                 ' re-enters this handler. No and Cancel just return.
-                                If MsgBox(Nosa("lic_expi") & vbCrLf & vbCrLf & Nosa("renew_lic"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question) = MsgBoxResult.Yes Then tsmiLBuy.PerformClick()
+                                If MsgBox(LangText("lic_expi") & vbCrLf & vbCrLf & LangText("renew_lic"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question) = MsgBoxResult.Yes Then tsmiLBuy.PerformClick()
                                 Exit Sub
                             Case "ERR_PCS"
-                                If MsgBox(Nosa("used_up_pcs"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question) = MsgBoxResult.Yes Then tsmiLBuy.PerformClick()
+                                If MsgBox(LangText("used_up_pcs"), MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question) = MsgBoxResult.Yes Then tsmiLBuy.PerformClick()
                                 Exit Sub
                             Case Else : Exit Sub
                         End Select
@@ -339,7 +339,7 @@ Partial Public Class Main
                 ' next interval.
                 t_Tick(t, New EventArgs)
 
-                MsgBox(Nosa("congratulation"), MsgBoxStyle.Information)
+                MsgBox(LangText("congratulation"), MsgBoxStyle.Information)
 
             Case "tsmiLRetrieve"
 

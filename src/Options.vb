@@ -37,7 +37,7 @@ Public Class Options
                 ' be un-hidden here.
                 If FileIO.FileSystem.FileExists(p) OrElse FileIO.FileSystem.DirectoryExists(p) Then
                     li = tlvHidden.Items.Add(p) : li.UseItemStyleForSubItems = False
-                    li.SubItems.Add(SelfService.Nosa("remove1")) : li.SubItems(1).ForeColor = Color.FromArgb(0, 102, 204)
+                    li.SubItems.Add(SelfService.LangText("remove1")) : li.SubItems(1).ForeColor = Color.FromArgb(0, 102, 204)
                     li.SubItems(1).Font = New Font(li.Font, FontStyle.Underline)
                     If FileIO.FileSystem.FileExists(p) Then
                         ic = TFile.GetFileIcon(p, TFile.IconSize.Small, False)
@@ -56,10 +56,10 @@ Public Class Options
 
     Private Sub LoadLangText()
         If Not startPath Like "*Debug" Then On Error Resume Next
-        Me.Text = SelfService.Nosa(Me.AccessibleDescription)
+        Me.Text = SelfService.LangText(Me.AccessibleDescription)
         SelfService.LoadControlsText(Me, tt)
-        chName.Text = SelfService.Nosa("name") : chPath.Text = SelfService.Nosa("path")
-        chRes.Text = SelfService.Nosa("res") : chAction.Text = SelfService.Nosa("action")
+        chName.Text = SelfService.LangText("name") : chPath.Text = SelfService.LangText("path")
+        chRes.Text = SelfService.LangText("res") : chAction.Text = SelfService.LangText("action")
         ' Translated captions change label widths. So controls are repositioned from those widths,
         ' with 9-pixel gaps.
         rbLast.Left = lStartPos.Left + lStartPos.Width + 9 : rbTray.Left = rbLast.Left + rbLast.Width + 9
@@ -93,8 +93,8 @@ Public Class Options
         Dim ffam() As System.Drawing.FontFamily = fonts.Families : fonts.Dispose()
         For Each f As System.Drawing.FontFamily In ffam : cbFont.Items.Add(f.Name) : Next
         tlv.Items.Clear()
-        tlv.Items.Add(SelfService.Nosa("preview") + ".jpg") : tlv.Items(0).SubItems.Add("F:\test-pictures")
-        tlv.Items.Add(SelfService.Nosa("preview") + ".txt") : tlv.Items(1).SubItems.Add("F:\test-documents")
+        tlv.Items.Add(SelfService.LangText("preview") + ".jpg") : tlv.Items(0).SubItems.Add("F:\test-pictures")
+        tlv.Items.Add(SelfService.LangText("preview") + ".txt") : tlv.Items(1).SubItems.Add("F:\test-documents")
         ' The list must be cleared and the folder icon added before LoadSettings, because folder
         ' rows use index 0.
         il.Images.Clear() : il.Images.Add(My.Resources.folder16)
@@ -135,7 +135,7 @@ Public Class Options
             If lBgColor.BackColor = Color.White OrElse lHighlightColor.BackColor = Color.White Then
                 ' Exit Sub skips Save and Close, so the dialog stays open. By then the main list
                 ' already shows the new font, colours and grid.
-                MsgBox(SelfService.Nosa("no_white"), MsgBoxStyle.Information) : Exit Sub
+                MsgBox(SelfService.LangText("no_white"), MsgBoxStyle.Information) : Exit Sub
             Else
                 My.Settings.cust_theme = CStr(lBgColor.BackColor.ToArgb.ToString) + "|" + CStr(lHighlightColor.BackColor.ToArgb.ToString)
                 My.Settings.theme = "cust"
@@ -144,7 +144,7 @@ Public Class Options
         My.Settings.Save()
         ' An error skipped above keeps the dialog open and is shown in place of the success.
         If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Exclamation) : Exit Sub
-        MsgBox(SelfService.Nosa("save_succ"), MsgBoxStyle.Information) : Me.Close()
+        MsgBox(SelfService.LangText("save_succ"), MsgBoxStyle.Information) : Me.Close()
     End Sub
 
     Private Sub Buttons_Click(sender As Object, e As EventArgs) Handles lSave.Click, lCancel.Click, lReset.Click, bFore.Click, bBack.Click
@@ -243,7 +243,7 @@ Public Class Options
             tlvHidden.Cursor = Cursors.Default
         Else
             ' The remove link is recognised by its translated caption.
-            If h.SubItem.Text = SelfService.Nosa("remove1") Then
+            If h.SubItem.Text = SelfService.LangText("remove1") Then
                 tlvHidden.Cursor = Cursors.Hand
             Else
                 tlvHidden.Cursor = Cursors.Default
@@ -255,7 +255,7 @@ Public Class Options
         If Not startPath Like "*Debug" Then On Error Resume Next
         Dim h As ListViewHitTestInfo = tlvHidden.HitTest(e.Location)
         If Not h.SubItem Is Nothing Then
-            If h.SubItem.Text = SelfService.Nosa("remove1") Then
+            If h.SubItem.Text = SelfService.LangText("remove1") Then
                 ' The data file is written at once, not on Save. The tick handler is then called
                 ' to refresh the main list.
                 xe = SelfService.QueryItem(h.Item.Text) : xe.SetAttribute("hidden", "N") : xd.Save(dataFile)

@@ -15,7 +15,7 @@ Module SelfService
             If ver.Length > 2 AndAlso ver.Length < 10 Then
                 ' Any reply other than exactly "13.0" is treated as a newer version.
                 If ver <> "13.0" Then ' New versions found
-                    If MsgBox(Nosa("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Ok Then
+                    If MsgBox(LangText("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Ok Then
                         Select Case My.Settings.lang
                             Case "sc"
                                 OpenRes(My.Settings.u_updates_sc)
@@ -29,13 +29,13 @@ Module SelfService
                         Application.Exit()
                     End If
                 Else ' Already the latest version
-                    If silent = False Then MsgBox(Nosa("no_new_ver"), MsgBoxStyle.Information)
+                    If silent = False Then MsgBox(LangText("no_new_ver"), MsgBoxStyle.Information)
                 End If
             Else ' Failed to get latest version number
-                If silent = False Then MsgBox(Nosa("internet_err"), MsgBoxStyle.Exclamation)
+                If silent = False Then MsgBox(LangText("internet_err"), MsgBoxStyle.Exclamation)
             End If
         Catch ex As Exception
-            If silent = False Then MsgBox(Nosa("internet_err"), MsgBoxStyle.Exclamation)
+            If silent = False Then MsgBox(LangText("internet_err"), MsgBoxStyle.Exclamation)
         End Try
     End Sub
 
@@ -68,9 +68,9 @@ Module SelfService
             ' Only exactly 1 takes the singular; 0 and every other value under 1024 take the
             ' plural.
             Case 1
-                formattedSize = Format(originalSize, "#,0") & Nosa("byte")
+                formattedSize = Format(originalSize, "#,0") & LangText("byte")
             Case Else
-                formattedSize = Format(originalSize, "#,0") & Nosa("bytes")
+                formattedSize = Format(originalSize, "#,0") & LangText("bytes")
         End Select
         Return formattedSize
     End Function
@@ -83,7 +83,7 @@ Module SelfService
             ' error and returns Nothing.
             Return xd.SelectSingleNode("/ARA_DATA/*[@path = """ & path & """]")
         Catch exc As Exception
-            MsgBox(Nosa("inter_err") & exc.Message & vbCrLf & Nosa("check_data") & dataFile & ".", MsgBoxStyle.Exclamation)
+            MsgBox(LangText("inter_err") & exc.Message & vbCrLf & LangText("check_data") & dataFile & ".", MsgBoxStyle.Exclamation)
         End Try
     End Function
 
@@ -132,9 +132,9 @@ Module SelfService
         If Main.Text.Contains(" - ") Then
             ' Everything before the first " - " is kept and only the count part is rebuilt, so
             ' repeated calls do not stack counts.
-            Main.Text = Main.Text.Substring(0, Main.Text.IndexOf(" - ")) & " - " & Nosa("items") & Main.tlv.Items.Count
+            Main.Text = Main.Text.Substring(0, Main.Text.IndexOf(" - ")) & " - " & LangText("items") & Main.tlv.Items.Count
         Else
-            Main.Text &= " - " & Nosa("items") & Main.tlv.Items.Count
+            Main.Text &= " - " & LangText("items") & Main.tlv.Items.Count
         End If
         ' This swaps the word "items" anywhere in the title, so it applies only to English.
         If Main.tlv.Items.Count = 1 AndAlso My.Settings.lang = "en" Then Main.Text = Main.Text.Replace("items", "item")
@@ -145,28 +145,28 @@ Module SelfService
         Dim lType As String = String.Empty
         Select Case licenseType
             Case "SG" ' single user
-                lType = Nosa("single_license")
+                lType = LangText("single_license")
             Case "PS" ' personal
-                lType = Nosa("personal_license")
+                lType = LangText("personal_license")
             Case "HM" ' home
-                lType = Nosa("home_license")
+                lType = LangText("home_license")
             Case "TM" ' teams
                 ' The placeholder takes the licensed PC count with thousands separators, e.g. 1500
                 ' shows "1,500".
-                lType = Nosa("team_license_cust").Replace("XXXX", Format(CInt(licensedPCs), "#,0"))
+                lType = LangText("team_license_cust").Replace("XXXX", Format(CInt(licensedPCs), "#,0"))
             Case "EP" ' enterprise
-                lType = Nosa("enter_license_cust").Replace("XXXX", Format(CInt(licensedPCs), "#,0"))
+                lType = LangText("enter_license_cust").Replace("XXXX", Format(CInt(licensedPCs), "#,0"))
             Case Else
                 If inter.Name = "Main" Then
                     ' Remaining trial days are 16 minus days used, e.g. 5 used shows 11.
-                    lType = Nosa("trial_tile") & (16 - usedDays).ToString & ", " & "<F5> " & Nosa("purchase")
+                    lType = LangText("trial_tile") & (16 - usedDays).ToString & ", " & "<F5> " & LangText("purchase")
                 Else
-                    lType = Nosa("trial_version")
+                    lType = LangText("trial_version")
                 End If
         End Select
         If inter.Name = "Main" Then
             With Main
-                .Text = "Advanced Recent Access" & " [" & lType & "] - " & Nosa("items") & .tlv.Items.Count
+                .Text = "Advanced Recent Access" & " [" & lType & "] - " & LangText("items") & .tlv.Items.Count
                 ' Here a count of zero also gets the singular, unlike DisplayCount, which
                 ' singularises only at exactly one.
                 If .tlv.Items.Count < 2 AndAlso My.Settings.lang = "en" Then .Text = .Text.Replace("items", "item")
@@ -176,7 +176,7 @@ Module SelfService
         End If
     End Sub
 
-    Public Function Nosa(ByVal entry As String) As String
+    Public Function LangText(ByVal entry As String) As String
         On Error Resume Next : If startPath Like "*Debug" Then Debug.Print(New StackFrame(0, True).GetMethod.Name)
         ' Keys are looked up in lowercase; a missing key returns the key itself, so untranslated
         ' text shows its key.
@@ -229,12 +229,12 @@ Module SelfService
 
     Public Sub DeleteSC(ByVal permanently As Boolean)
         ' delete shortcut files, recycle or permanently
-        If permanently = False AndAlso HasAppSelected() Then MsgBox(Nosa("app_short"), MsgBoxStyle.Information)
+        If permanently = False AndAlso HasAppSelected() Then MsgBox(LangText("app_short"), MsgBoxStyle.Information)
         Dim del As String = String.Empty
         If permanently = True Then 'permanently
-            del = Nosa("del_sc_prompt")
+            del = LangText("del_sc_prompt")
         Else
-            del = Nosa("rec_sc_prompt")
+            del = LangText("rec_sc_prompt")
         End If
         ' Only Yes proceeds; No and Cancel both leave everything as it is.
         If MsgBox(del, MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel) = MsgBoxResult.Yes Then
@@ -517,33 +517,33 @@ Module SelfService
         For Each ctl As Control In f.Controls
             If ctl.AccessibleDescription IsNot Nothing Then
                 If ctl.AccessibleDescription.Length > 0 Then
-                    ctl.Text = Nosa(ctl.AccessibleDescription)
+                    ctl.Text = LangText(ctl.AccessibleDescription)
                 End If
             End If
             If ctl.AccessibleName IsNot Nothing Then
                 If ctl.AccessibleName.Length > 0 Then
-                    tt.SetToolTip(ctl, Nosa(ctl.AccessibleName))
+                    tt.SetToolTip(ctl, LangText(ctl.AccessibleName))
                 End If
             End If
             If TypeOf (ctl) Is Panel OrElse TypeOf (ctl) Is GroupBox Then
                 For Each c As Control In ctl.Controls
                     If c.AccessibleDescription IsNot Nothing Then
-                        If c.AccessibleDescription.Length > 0 Then c.Text = Nosa(c.AccessibleDescription)
+                        If c.AccessibleDescription.Length > 0 Then c.Text = LangText(c.AccessibleDescription)
                     End If
                     If c.AccessibleName IsNot Nothing Then
                         If c.AccessibleName.Length > 0 Then
-                            tt.SetToolTip(c, Nosa(c.AccessibleName))
+                            tt.SetToolTip(c, LangText(c.AccessibleName))
                         End If
                     End If
                     ' the following control are one step more in
                     If TypeOf (c) Is Panel OrElse TypeOf (c) Is GroupBox Then
                         For Each subc As Control In c.Controls
                             If subc.AccessibleDescription IsNot Nothing Then
-                                If subc.AccessibleDescription.Length > 0 Then subc.Text = Nosa(subc.AccessibleDescription)
+                                If subc.AccessibleDescription.Length > 0 Then subc.Text = LangText(subc.AccessibleDescription)
                             End If
                             If subc.AccessibleName IsNot Nothing Then
                                 If subc.AccessibleName.Length > 0 Then
-                                    tt.SetToolTip(subc, Nosa(subc.AccessibleName))
+                                    tt.SetToolTip(subc, LangText(subc.AccessibleName))
                                 End If
                             End If
                         Next
@@ -562,14 +562,14 @@ Module SelfService
             If TypeOf (item) Is ToolStripMenuItem Then
                 mi = item
                 If mi.AccessibleDescription IsNot Nothing Then
-                    If mi.AccessibleDescription.Length > 0 Then mi.Text = Nosa(mi.AccessibleDescription)
+                    If mi.AccessibleDescription.Length > 0 Then mi.Text = LangText(mi.AccessibleDescription)
                 End If
                 For Each subItem As Object In mi.DropDownItems
                     Dim mmi As ToolStripMenuItem
                     If TypeOf (subItem) Is ToolStripMenuItem Then
                         mmi = subItem
                         If mmi.AccessibleDescription IsNot Nothing Then
-                            If mmi.AccessibleDescription.Length > 0 Then mmi.Text = Nosa(mmi.AccessibleDescription)
+                            If mmi.AccessibleDescription.Length > 0 Then mmi.Text = LangText(mmi.AccessibleDescription)
                         End If
                     End If
                 Next

@@ -40,9 +40,9 @@ Public Class Splash
 
     Private Sub Me_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         If Not startPath Like "*Debug" Then On Error Resume Next
-        lIntro.Text = Nosa("ara_intro")
+        lIntro.Text = LangText("ara_intro")
         ' Set before the thread starts, so the loop finds a matching case.
-        lProgress.Text = Nosa("load_res")
+        lProgress.Text = LangText("load_res")
         Dim thrProgress = New Thread(AddressOf ShowProgress)
         thrProgress.Start()
         SetTheme()
@@ -57,20 +57,20 @@ Public Class Splash
             ' The label belongs to the form's thread, so the text is changed there.
             Invoke(Sub()
                 Select Case lProgress.Text
-                    Case Nosa("load_res")
-                        lProgress.Text = $"{Nosa("load_res")} >"
-                    Case $"{Nosa("load_res")} >"
-                        lProgress.Text = $"{Nosa("load_res")} > >"
-                    Case $"{Nosa("load_res")} > >"
-                        lProgress.Text = $"{Nosa("load_res")} > > >"
-                    Case $"{Nosa("load_res")} > > >"
-                        lProgress.Text = $"{Nosa("load_res")} > > > >"
-                    Case $"{Nosa("load_res")} > > > >"
-                        lProgress.Text = $"{Nosa("load_res")} > > > > >"
-                    Case $"{Nosa("load_res")} > > > > >"
-                        lProgress.Text = $"{Nosa("load_res")} > > > > > >"
-                    Case $"{Nosa("load_res")} > > > > > >"
-                        lProgress.Text = $"{Nosa("load_res")} >"
+                    Case LangText("load_res")
+                        lProgress.Text = $"{LangText("load_res")} >"
+                    Case $"{LangText("load_res")} >"
+                        lProgress.Text = $"{LangText("load_res")} > >"
+                    Case $"{LangText("load_res")} > >"
+                        lProgress.Text = $"{LangText("load_res")} > > >"
+                    Case $"{LangText("load_res")} > > >"
+                        lProgress.Text = $"{LangText("load_res")} > > > >"
+                    Case $"{LangText("load_res")} > > > >"
+                        lProgress.Text = $"{LangText("load_res")} > > > > >"
+                    Case $"{LangText("load_res")} > > > > >"
+                        lProgress.Text = $"{LangText("load_res")} > > > > > >"
+                    Case $"{LangText("load_res")} > > > > > >"
+                        lProgress.Text = $"{LangText("load_res")} >"
                 End Select
             End Sub)
             Thread.Sleep(400)

@@ -20,14 +20,14 @@ Namespace My
             Dim trackDocs As Object = Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", Nothing)
             If trackDocs IsNot Nothing Then
                 If CInt(trackDocs) = 0 Then
-                    If MsgBox(SelfService.Nosa("turnon_recent"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                    If MsgBox(SelfService.LangText("turnon_recent"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", 1, RegistryValueKind.DWord)
                     End If
                 End If
                 ' Reads the value again, so the notice also shows when the user declined or the
                 ' write did not take effect.
                 If CInt(Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\Advanced", "Start_TrackDocs", Nothing)) = 0 Then
-                    MsgBox(SelfService.Nosa("turn_recent_again"), MsgBoxStyle.Information)
+                    MsgBox(SelfService.LangText("turn_recent_again"), MsgBoxStyle.Information)
                 End If
             End If
             Declarer.dataFile = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\ZALVINIA\"
@@ -75,11 +75,11 @@ Namespace My
             End If
             If result.Length > 0 Then
                 If result = "ERR_TIME" Then
-                    If MsgBox(SelfService.Nosa("lic_expi") & vbCrLf & vbCrLf & SelfService.Nosa("renew_lic"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Yes Then
+                    If MsgBox(SelfService.LangText("lic_expi") & vbCrLf & vbCrLf & SelfService.LangText("renew_lic"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Yes Then
                         My.Forms.Main.tsmiLBuy.PerformClick()
                     End If
                 ElseIf result = "ERR_PCS" Then
-                    If MsgBox(SelfService.Nosa("used_up_pcs"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Yes Then
+                    If MsgBox(SelfService.LangText("used_up_pcs"), MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question Or MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Yes Then
                         My.Forms.Main.tsmiLBuy.PerformClick()
                     End If
                 End If

@@ -188,7 +188,7 @@ Public Class JobsTests
                    Assert.True(Ui.Item(picked).Selected)
                    Assert.Equal("Y", Record(picked).GetAttribute("added"))
                    Ui.Choose(m.tsmiDD2)
-                   Assert.Equal(SelfService.Nosa("dad_tip"), Ui.Dialogs.Last)
+                   Assert.Equal(SelfService.LangText("dad_tip"), Ui.Dialogs.Last)
                End Sub)
     End Sub
 
@@ -430,7 +430,7 @@ Public Class JobsTests
                        Next
                        ' The context menus follow too, down to the list's Add submenu.
                        For Each mi As ToolStripMenuItem In {m.tsmiRun, m.tsmiFolder2, m.tsmiLBuy, m.tsmiHelp}
-                           Assert.Equal(SelfService.Nosa(mi.AccessibleDescription), mi.Text)
+                           Assert.Equal(SelfService.LangText(mi.AccessibleDescription), mi.Text)
                        Next
                    Next
                    Assert.Equal("en", My.MySettings.Default.lang)
