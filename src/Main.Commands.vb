@@ -57,15 +57,15 @@ Partial Public Class Main
         Select Case controlName
             Case "lHide", "tsmiHide"
                 tlv.BeginUpdate()
-                For Each page As ListViewItem In tlv.SelectedItems
+                For Each item As ListViewItem In tlv.SelectedItems
                     ' The entry stays in the data file marked hidden rather than being deleted. It
                     ' is removed from allItems as well as the list view so the two stay in step.
-                    xe = QueryItem(page.Name)
+                    xe = QueryItem(item.Name)
                     xe.SetAttribute("hidden", "Y")
                     xd.Save(dataFile)
 
-                    allItems.Remove(page)
-                    tlv.Items.Remove(page)
+                    allItems.Remove(item)
+                    tlv.Items.Remove(item)
                 Next
                 tlv.EndUpdate()
 
@@ -122,20 +122,20 @@ Partial Public Class Main
                 Next
                 Exit Sub
             Case "lLocation", "tsmiLocation"
-                For Each page As ListViewItem In tlv.SelectedItems
+                For Each item As ListViewItem In tlv.SelectedItems
                     ' The item's folder is opened only when it exists. Missing folders are skipped
                     ' without a message.
-                    If DirectoryExists(page.SubItems("path").Text) Then
-                        TFile.ExecFileFolder(page.SubItems("path").Text)
+                    If DirectoryExists(item.SubItems("path").Text) Then
+                        TFile.ExecFileFolder(item.SubItems("path").Text)
                     Else
                         'Do Nothing
                     End If
                 Next
                 Exit Sub
             Case "lPro", "tsmiPro"
-                For Each page As ListViewItem In tlv.SelectedItems
-                    If FileExists(page.Name) Or DirectoryExists(page.Name) Then
-                        TFile.ShowProperty(Me.Handle, page.Name)
+                For Each item As ListViewItem In tlv.SelectedItems
+                    If FileExists(item.Name) Or DirectoryExists(item.Name) Then
+                        TFile.ShowProperty(Me.Handle, item.Name)
                     Else
                         'Do Nothing
                     End If
@@ -144,9 +144,9 @@ Partial Public Class Main
 
             Case "lPath", "tsmiPath"
                 Dim paths As String = String.Empty
-                For Each page As ListViewItem In tlv.SelectedItems
+                For Each item As ListViewItem In tlv.SelectedItems
                     ' Every path, the last one included, is followed by CRLF.
-                    paths = paths & page.Tag.ToString & vbCrLf
+                    paths = paths & item.Tag.ToString & vbCrLf
                 Next
                 Clipboard.Clear()
                 Clipboard.SetText(paths)
@@ -161,11 +161,11 @@ Partial Public Class Main
                 RenameItem(tlv.SelectedItems(0))
             Case "lResetTimes", "tsmiResetTimes"
                 If MsgBox(LangText("reset_times_cfm"), vbQuestion + vbYesNoCancel) = MsgBoxResult.Yes Then
-                    For Each page As ListViewItem In tlv.SelectedItems
+                    For Each item As ListViewItem In tlv.SelectedItems
                         ' Reset sets the count to 1, not 0.
-                        page.SubItems("times").Text = "1"
+                        item.SubItems("times").Text = "1"
 
-                        xe = QueryItem(page.Name)
+                        xe = QueryItem(item.Name)
                         xe.SetAttribute("times", "1")
                         xd.Save(dataFile)
 
@@ -265,14 +265,14 @@ Partial Public Class Main
         ' A cancelled dialog leaves SelectedPath empty, and nothing is copied.
         If fbd.SelectedPath.Length < 1 Then Exit Sub
 
-        For Each page As ListViewItem In tlv.SelectedItems
+        For Each item As ListViewItem In tlv.SelectedItems
             Try
-                If FileExists(page.Name) Then
+                If FileExists(item.Name) Then
                     ' The target keeps the source's file or folder name. A failure skips only that
                     ' item, because the Catch is empty.
-                    CopyFile(page.Name, fbd.SelectedPath & "\" & Path.GetFileName(page.Name), FileIO.UIOption.AllDialogs)
-                ElseIf DirectoryExists(page.Name) Then
-                    CopyDirectory(page.Name, fbd.SelectedPath & "\" & Path.GetFileName(page.Name), FileIO.UIOption.AllDialogs)
+                    CopyFile(item.Name, fbd.SelectedPath & "\" & Path.GetFileName(item.Name), FileIO.UIOption.AllDialogs)
+                ElseIf DirectoryExists(item.Name) Then
+                    CopyDirectory(item.Name, fbd.SelectedPath & "\" & Path.GetFileName(item.Name), FileIO.UIOption.AllDialogs)
                 End If
             Catch ex As Exception
 
@@ -323,19 +323,19 @@ Partial Public Class Main
         If fbd.SelectedPath.Length < 1 Then Exit Sub
 
         tlv.BeginUpdate()
-        For Each page As ListViewItem In tlv.SelectedItems
+        For Each item As ListViewItem In tlv.SelectedItems
             Try
-                If FileExists(page.Name) Then
-                    MoveFile(page.Name, fbd.SelectedPath & "\" & Path.GetFileName(page.Name), FileIO.UIOption.AllDialogs)
-                ElseIf DirectoryExists(page.Name) Then
-                    MoveDirectory(page.Name, fbd.SelectedPath & "\" & Path.GetFileName(page.Name), FileIO.UIOption.AllDialogs)
+                If FileExists(item.Name) Then
+                    MoveFile(item.Name, fbd.SelectedPath & "\" & Path.GetFileName(item.Name), FileIO.UIOption.AllDialogs)
+                ElseIf DirectoryExists(item.Name) Then
+                    MoveDirectory(item.Name, fbd.SelectedPath & "\" & Path.GetFileName(item.Name), FileIO.UIOption.AllDialogs)
                 End If
 
                 ' The entry is dropped only if the source no longer exists, so a cancelled or
                 ' failed move leaves it listed.
-                If Not FileExists(page.Name) AndAlso Not DirectoryExists(page.Name) Then
-                    allItems.Remove(page)
-                    tlv.Items.Remove(page)
+                If Not FileExists(item.Name) AndAlso Not DirectoryExists(item.Name) Then
+                    allItems.Remove(item)
+                    tlv.Items.Remove(item)
                 End If
             Catch ex As Exception
 
@@ -361,27 +361,27 @@ Partial Public Class Main
 
         If MsgBox(msg, vbYesNoCancel + vbQuestion) = vbYes Then
             tlv.BeginUpdate()
-            For Each page As ListViewItem In tlv.SelectedItems
+            For Each item As ListViewItem In tlv.SelectedItems
                 Try
-                    If FileExists(page.Name) Then
+                    If FileExists(item.Name) Then
                         If permanently Then
-                            DeleteFile(page.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                            DeleteFile(item.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Else
-                            DeleteFile(page.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                            DeleteFile(item.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         End If
-                    ElseIf DirectoryExists(page.Name) Then
+                    ElseIf DirectoryExists(item.Name) Then
                         If permanently Then
-                            DeleteDirectory(page.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                            DeleteDirectory(item.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
                         Else
-                            DeleteDirectory(page.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                            DeleteDirectory(item.Name, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         End If
                     End If
 
                     ' As with moving, the entry is removed only once the path is really gone, so a
                     ' cancelled or failed delete keeps it.
-                    If Not FileExists(page.Name) AndAlso Not DirectoryExists(page.Name) Then
-                        allItems.Remove(page)
-                        tlv.Items.Remove(page)
+                    If Not FileExists(item.Name) AndAlso Not DirectoryExists(item.Name) Then
+                        allItems.Remove(item)
+                        tlv.Items.Remove(item)
                     End If
                 Catch ex As Exception
 

@@ -12,8 +12,8 @@ Partial Public Class Main
         SelfService.LoadControlsText(Me, tt)
         For Each iCont In components.Components
             If TypeOf iCont Is ContextMenuStrip Then
-                Dim ico As ContextMenuStrip = iCont
-                SelfService.LoadMenusText(ico)
+                Dim menu As ContextMenuStrip = iCont
+                SelfService.LoadMenusText(menu)
             End If
         Next
         tsmiAbout.Text = SelfService.LangText("about") & "Advanced Recent Access"
@@ -68,7 +68,7 @@ Partial Public Class Main
         End With
 
         Dim mnuItem As ToolStripMenuItem
-        Dim first_item As Boolean
+        Dim lang_checked As Boolean
         For Each iCont In cmsLangs.Items
             ' The TypeOf test skips entries that are not menu items, such as the "-" entry.
             If TypeOf iCont Is ToolStripMenuItem Then
@@ -83,12 +83,12 @@ Partial Public Class Main
                 mnuItem = iCont
                 ' These code-to-text pairs must match the labels added above and the cases in
                 ' cmsLangs_ItemClicked. Only the first match is checked.
-                If (My.Settings.lang = "en" AndAlso mnuItem.Text = "English") OrElse (My.Settings.lang = "pl" AndAlso mnuItem.Text = "Polski") OrElse (My.Settings.lang = "pt_br" AndAlso mnuItem.Text = "Português (Brasil)") OrElse (My.Settings.lang = "de" AndAlso mnuItem.Text = "Deutsch") OrElse (My.Settings.lang = "vi" AndAlso mnuItem.Text = "Tiếng Việt") OrElse (My.Settings.lang = "fr" AndAlso mnuItem.Text = "Français") OrElse (My.Settings.lang = "it" AndAlso mnuItem.Text = "Italiano") OrElse (My.Settings.lang = "sv" AndAlso mnuItem.Text = "Svenska") OrElse (My.Settings.lang = "ru" AndAlso mnuItem.Text = "Русский") OrElse (My.Settings.lang = "hu" AndAlso mnuItem.Text = "Magyar") OrElse (My.Settings.lang = "fi" AndAlso mnuItem.Text = "Suomi") OrElse (My.Settings.lang = "es" AndAlso mnuItem.Text = "Español") OrElse (My.Settings.lang = "tr" AndAlso mnuItem.Text = "Türkçe") OrElse (My.Settings.lang = "ko" AndAlso mnuItem.Text = "한국어") OrElse (My.Settings.lang = "sl" AndAlso mnuItem.Text = "Slovenščina") OrElse (My.Settings.lang = "sc" AndAlso mnuItem.Text = "简体中文") OrElse (My.Settings.lang = "tc" AndAlso mnuItem.Text = "繁體中文") Then mnuItem.Checked = True : first_item = True : Exit For
+                If (My.Settings.lang = "en" AndAlso mnuItem.Text = "English") OrElse (My.Settings.lang = "pl" AndAlso mnuItem.Text = "Polski") OrElse (My.Settings.lang = "pt_br" AndAlso mnuItem.Text = "Português (Brasil)") OrElse (My.Settings.lang = "de" AndAlso mnuItem.Text = "Deutsch") OrElse (My.Settings.lang = "vi" AndAlso mnuItem.Text = "Tiếng Việt") OrElse (My.Settings.lang = "fr" AndAlso mnuItem.Text = "Français") OrElse (My.Settings.lang = "it" AndAlso mnuItem.Text = "Italiano") OrElse (My.Settings.lang = "sv" AndAlso mnuItem.Text = "Svenska") OrElse (My.Settings.lang = "ru" AndAlso mnuItem.Text = "Русский") OrElse (My.Settings.lang = "hu" AndAlso mnuItem.Text = "Magyar") OrElse (My.Settings.lang = "fi" AndAlso mnuItem.Text = "Suomi") OrElse (My.Settings.lang = "es" AndAlso mnuItem.Text = "Español") OrElse (My.Settings.lang = "tr" AndAlso mnuItem.Text = "Türkçe") OrElse (My.Settings.lang = "ko" AndAlso mnuItem.Text = "한국어") OrElse (My.Settings.lang = "sl" AndAlso mnuItem.Text = "Slovenščina") OrElse (My.Settings.lang = "sc" AndAlso mnuItem.Text = "简体中文") OrElse (My.Settings.lang = "tc" AndAlso mnuItem.Text = "繁體中文") Then mnuItem.Checked = True : lang_checked = True : Exit For
             End If
         Next
 
         ' A saved code that matches no label falls back to checking English.
-        If first_item = False Then
+        If lang_checked = False Then
             For Each iCont In cmsLangs.Items
                 If TypeOf iCont Is ToolStripMenuItem Then
                     mnuItem = iCont
@@ -101,7 +101,6 @@ Partial Public Class Main
         ' example, text 120 px wide gives a 165 px label.
         lPath.AutoSize = True
         Dim lPath_length As Integer = lPath.Width
-        lPath_length = lPath.Width
         lPath.AutoSize = False
         lPath.Width = lPath_length + 45
         ' Each control sits 2 px right of the one before and depends on its width after
@@ -339,12 +338,12 @@ Partial Public Class Main
 
         lProgress.BackColor = Declarer.theme("highlight")
 
-        Dim ico As ContextMenuStrip
+        Dim menu As ContextMenuStrip
         For Each iCont In components.Components
             If TypeOf iCont Is ContextMenuStrip Then
-                ico = iCont
+                menu = iCont
                 ' The menu with Text "THEMES" is skipped because it gets its own renderer below.
-                If ico.Text <> "THEMES" Then SelfService.SetCMSTheme(ico)
+                If menu.Text <> "THEMES" Then SelfService.SetCMSTheme(menu)
             End If
         Next
 
