@@ -34,8 +34,8 @@ Partial Public Class Main
                 .refresh = 30
                 .font_name = "Segoe UI"
                 .font_size = 9
-                .fore_color = -12040120
-                .back_color = -1
+                .fore_color = DEF_FORE
+                .back_color = DEF_BACK
                 .show_grid = True
                 .theme = "Blue"
                 .hide_buttons = False

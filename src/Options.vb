@@ -137,7 +137,7 @@ Public Class Options
                 ' already shows the new font, colours and grid.
                 MsgBox(SelfService.LangText("no_white"), MsgBoxStyle.Information) : Exit Sub
             Else
-                My.Settings.cust_theme = CStr(lBgColor.BackColor.ToArgb.ToString) + "|" + CStr(lHighlightColor.BackColor.ToArgb.ToString)
+                My.Settings.cust_theme = lBgColor.BackColor.ToArgb.ToString + "|" + lHighlightColor.BackColor.ToArgb.ToString
                 My.Settings.theme = "cust"
             End If
         End If
@@ -159,8 +159,8 @@ Public Class Options
                 ' Reset only changes the controls; nothing is stored until Save. The custom theme
                 ' and hidden items are left as they are.
                 cbAutoRun.Checked = True : rbLast.Checked = True : nudRef.Value = 30 : cbFont.Text = "Segoe UI" : nudSize.Value = 9
-                bFore.ForeColor = Color.FromArgb(-12040120) : bBack.ForeColor = Color.FromArgb(-12040120)
-                bFore.BackColor = Color.FromArgb(-1) : bBack.BackColor = Color.FromArgb(-1)
+                bFore.ForeColor = Color.FromArgb(DEF_FORE) : bBack.ForeColor = Color.FromArgb(DEF_FORE)
+                bFore.BackColor = Color.FromArgb(DEF_BACK) : bBack.BackColor = Color.FromArgb(DEF_BACK)
                 cbGrid.Checked = True : Preview()
             Case "bFore"
                 Dim d As New ColorDialog()

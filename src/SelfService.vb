@@ -13,8 +13,8 @@ Module SelfService
             ' A reply of 2 characters or fewer, or 10 or more, is treated as a failed lookup
             ' rather than a version.
             If ver.Length > 2 AndAlso ver.Length < 10 Then
-                ' Any reply other than exactly "13.0" is treated as a newer version.
-                If ver <> "13.0" Then ' New versions found
+                ' Any reply other than exactly MAIN_VER is treated as a newer version.
+                If ver <> MAIN_VER Then ' New versions found
                     If MsgBox(LangText("new_ver_found"), MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.MsgBoxSetForeground) = MsgBoxResult.Ok Then
                         Select Case My.Settings.lang
                             Case "sc"
