@@ -41,10 +41,9 @@ Public Class Options
                     li.SubItems(1).Font = New Font(li.Font, FontStyle.Underline)
                     If FileIO.FileSystem.FileExists(p) Then
                         ic = TFile.GetFileIcon(p, TFile.IconSize.Small, False)
-                        If ic IsNot Nothing Then il.Images.Add(ic)
                         ' File icons are appended after the folder icon that Me_Shown puts at
                         ' index 0; a file without an icon shows none.
-                        If ic IsNot Nothing Then li.ImageIndex = il.Images.Count - 1
+                        If ic IsNot Nothing Then il.Images.Add(ic) : li.ImageIndex = il.Images.Count - 1
                     Else
                         li.ImageIndex = 0
                     End If

@@ -377,10 +377,12 @@ Module SelfService
             If Not Main.tlv.Items.ContainsKey(targetPath.ToLower) Then
                 ' first time adding
                 Dim fileIcon As Drawing.Icon = TFile.GetFileIcon(targetPath, TFile.IconSize.Small, False)
-                If fileIcon IsNot Nothing Then Main.il.Images.Add(fileIcon)
+                If fileIcon IsNot Nothing Then
+                    Main.il.Images.Add(fileIcon)
+                    ' The icon just added is the last in the list; a file without an icon shows none.
+                    lvi.ImageIndex = Main.il.Images.Count - 1
+                End If
                 lvi.Text = itemText
-                ' The icon just added is the last in the list; a file without an icon shows none.
-                If fileIcon IsNot Nothing Then lvi.ImageIndex = Main.il.Images.Count - 1
                 lvi.SubItems("path").Text = file.ParentFolder.Path
                 lvi.SubItems("times").Text = xe.GetAttribute("times")
                 lvi.SubItems("type").Text = file.Type
